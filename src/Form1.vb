@@ -26,7 +26,7 @@ Public Class Form1
 
         ' This path and the one used to open the file are relative to the current working
         ' directory, not the program folder.
-        If Not File.Exists("resources.resx") Then
+        If Not File.Exists("Resources.resx") Then
 
             MsgBox("Required RESX file is missing. The software will close.", MsgBoxStyle.OkOnly, "Error")
             KillApp()
