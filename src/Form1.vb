@@ -142,11 +142,15 @@ Public Class Form1
     End Sub
 
     Private Sub SaveSettings()
-
+        SaveSetting("Guarantee Generator", "Settings", "txtProduct", txtProduct.Text)
+        SaveSetting("Guarantee Generator", "Settings", "txtPrice", txtPrice.Text)
+        SaveSetting("Guarantee Generator", "Settings", "txtGuarantee", txtGuarantee.Text)
     End Sub
 
     Private Sub RestoreSettings()
-
+        txtProduct.Text = GetSetting("Guarantee Generator", "Settings", "txtProduct", "")
+        txtPrice.Text = GetSetting("Guarantee Generator", "Settings", "txtPrice", "")
+        txtGuarantee.Text = GetSetting("Guarantee Generator", "Settings", "txtGuarantee", "")
     End Sub
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click

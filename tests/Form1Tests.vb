@@ -74,6 +74,16 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Load_RestoresTheSavedInputs()
+        SaveSetting("Guarantee Generator", "Settings", "txtProduct", "Saved Product")
+        SaveSetting("Guarantee Generator", "Settings", "txtPrice", "$9")
+        SaveSetting("Guarantee Generator", "Settings", "txtGuarantee", "60 days")
+        Using frm As Form1 = ShowForm1(False, False, False)
+            Assert.Equal("Saved Product|$9|60 days", frm.txtProduct.Text & "|" & frm.txtPrice.Text & "|" & frm.txtGuarantee.Text)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("aaaa", "aa", 2)>
     <InlineData("Guarantee, guarantee, GUARANTEE", "guarantee", 3)>
