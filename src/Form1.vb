@@ -174,8 +174,7 @@ Public Class Form1
         Dim adjustedProduct As String = txtProduct.Text.Trim
         ' A fixed en-US culture keeps the casing the same whatever the user's culture is.
         ' ToTitleCase leaves words that are all capitals unchanged.
-        Dim x As New Globalization.CultureInfo("en-US", False)
-        Dim ti As TextInfo = x.TextInfo
+        Dim ti As TextInfo = New CultureInfo("en-US", False).TextInfo
         adjustedProduct = ti.ToTitleCase(adjustedProduct)
 
         Dim adjustedGuarantee As String = txtGuarantee.Text.Trim
