@@ -229,9 +229,9 @@ Public Class Form1
                                                                                "%Product%", adjustedProduct, 1, -1, CompareMethod.Text), _
                                                                                "%Price%", adjustedPrice, 1, -1, CompareMethod.Text)
 
-        Dim strGuarantee_1 As String = GetStringPart(newTestimonialsContents, "Guarantee 1:", "Guarantee 2:", False).trim
-        Dim strGuarantee_2 As String = GetStringPart(newTestimonialsContents, "Guarantee 2:", "Guarantee 3:", False).trim
-        Dim strGuarantee_3 As String = GetStringPart(newTestimonialsContents, "Guarantee 3:", "", False).trim
+        Dim strGuarantee_1 As String = GetStringPart(newTestimonialsContents, "Guarantee 1:", "Guarantee 2:", False).Trim
+        Dim strGuarantee_2 As String = GetStringPart(newTestimonialsContents, "Guarantee 2:", "Guarantee 3:", False).Trim
+        Dim strGuarantee_3 As String = GetStringPart(newTestimonialsContents, "Guarantee 3:", "", False).Trim
 
 
         txtGuarantee1.Text = strGuarantee_1
