@@ -191,41 +191,41 @@ Public Class Form1
 
         adjustedGuarantee = ti.ToTitleCase(adjustedGuarantee)
 
-        Dim strGuarantee1 As String = txtGuarantee.Text.Trim
+        Dim adjustedGuarantee2 As String = txtGuarantee.Text.Trim
 
         ' Restores the plural for the second placeholder: "30 day" becomes "30 days", and "30
         ' days" is left alone because it does not end in "day".
-        If LCase(strGuarantee1).EndsWith("day") Then
-            strGuarantee1 = Replace(strGuarantee1, "day", "days", 1, -1, CompareMethod.Text)
-        ElseIf LCase(strGuarantee1).EndsWith("month") Then
-            strGuarantee1 = Replace(strGuarantee1, "month", "months", 1, -1, CompareMethod.Text)
-        ElseIf LCase(strGuarantee1).EndsWith("year") Then
-            strGuarantee1 = Replace(strGuarantee1, "year", "years", 1, -1, CompareMethod.Text)
+        If LCase(adjustedGuarantee2).EndsWith("day") Then
+            adjustedGuarantee2 = Replace(adjustedGuarantee2, "day", "days", 1, -1, CompareMethod.Text)
+        ElseIf LCase(adjustedGuarantee2).EndsWith("month") Then
+            adjustedGuarantee2 = Replace(adjustedGuarantee2, "month", "months", 1, -1, CompareMethod.Text)
+        ElseIf LCase(adjustedGuarantee2).EndsWith("year") Then
+            adjustedGuarantee2 = Replace(adjustedGuarantee2, "year", "years", 1, -1, CompareMethod.Text)
         End If
 
         ' The pluralising step above also turns "1 day" into "1 days", so a count of one or "one"
         ' is turned back to the singular here.
-        If LCase(strGuarantee1) = "1 days" Then
-            strGuarantee1 = "1 day"
-        ElseIf LCase(strGuarantee1) = "1 months" Then
-            strGuarantee1 = "1 month"
-        ElseIf LCase(strGuarantee1) = "1 years" Then
-            strGuarantee1 = "1 year"
-        ElseIf LCase(strGuarantee1) = "one days" Then
-            strGuarantee1 = "one day"
-        ElseIf LCase(strGuarantee1) = "one months" Then
-            strGuarantee1 = "one month"
-        ElseIf LCase(strGuarantee1) = "one years" Then
-            strGuarantee1 = "one year"
+        If LCase(adjustedGuarantee2) = "1 days" Then
+            adjustedGuarantee2 = "1 day"
+        ElseIf LCase(adjustedGuarantee2) = "1 months" Then
+            adjustedGuarantee2 = "1 month"
+        ElseIf LCase(adjustedGuarantee2) = "1 years" Then
+            adjustedGuarantee2 = "1 year"
+        ElseIf LCase(adjustedGuarantee2) = "one days" Then
+            adjustedGuarantee2 = "one day"
+        ElseIf LCase(adjustedGuarantee2) = "one months" Then
+            adjustedGuarantee2 = "one month"
+        ElseIf LCase(adjustedGuarantee2) = "one years" Then
+            adjustedGuarantee2 = "one year"
         End If
 
-        strGuarantee1 = LCase(strGuarantee1)
+        adjustedGuarantee2 = LCase(adjustedGuarantee2)
 
         ' Each later replacement also runs over text inserted by earlier ones, so a product name
         ' containing "%Price%" would receive the price.
         Dim newTestimonialsContents As String = Replace(Replace(Replace(Replace(strTestimonialsContents, _
                                                                                "%Guarantee%", adjustedGuarantee, 1, -1, CompareMethod.Text), _
-                                                                               "%Guarantee2%", strGuarantee1, 1, -1, CompareMethod.Text), _
+                                                                               "%Guarantee2%", adjustedGuarantee2, 1, -1, CompareMethod.Text), _
                                                                                "%Product%", adjustedProduct, 1, -1, CompareMethod.Text), _
                                                                                "%Price%", adjustedPrice, 1, -1, CompareMethod.Text)
 
