@@ -131,10 +131,9 @@ Public Class Form1
             Me.Width = picBottomAd.Width + 15 + picRightAd.Width + 15 + 15
 
         ElseIf chkInsertLeftAd And chkInsertRightAd And Not chkInsertBottomAd Then
-            ' When all three banners are shown, the designer layout is kept as it is.
             pnlMain.Top = 50
         Else
-
+            ' When all three banners are shown, the designer layout is kept as it is.
         End If
 
         RestoreSettings()
